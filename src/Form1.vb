@@ -215,7 +215,7 @@ Public Class Form1
                 buf = buf & "    geom1pos = [0,0];" & Chr(10)
                 buf = buf & "    opaqueBorders = true;" & Chr(10)
                 buf = buf & "    size = " & (CDbl(TextBox9.Text) * 0.5).ToString & ";" & Chr(10)
-                buf = buf & "    pos = [0.0," & Posy.ToString & "];" & Chr(10)
+                buf = buf & "    pos = [" & (Math.Cos(Math.PI * kakudo / 180) * (TextBox8.Text - TextBox9.Text)).ToString & "," & (Math.Sin(Math.PI * kakudo / 180) * (TextBox8.Text - TextBox9.Text)).ToString & "];" & Chr(10)
                 buf = buf & "    impulseLimit = " & TextBox13.Text & ";" & Chr(10)
                 buf = buf & "    color = [1.0, 1.0, 1.0, 1.0]};" & Chr(10)
                 geomID += 1
